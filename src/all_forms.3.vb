@@ -4,16 +4,6 @@ Imports System.Math
 Partial Public Class all_forms
     Inherits System.Windows.Forms.Form
 
-    Public lname() As String
-    Public crops_per_type() As Integer
-    Public incorporate() As Integer
-    Public name_crop() As String
-    Public vs() As String
-    Public n_fix_c() As Integer
-    Public n_r() As Single
-    Public mg_r() As Single
-    Public cn() As Single
-
     Private Sub combobox_fertilizers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Q_p(200) As Integer
         Dim Q_k(20) As Integer

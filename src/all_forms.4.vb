@@ -1,17 +1,6 @@
 Partial Public Class all_forms
     Inherits System.Windows.Forms.Form
 
-    Public name_crop() As String
-    Public vs() As String
-
-    Public n_r As Single()
-    Public mg_r As Single()
-    Public cn As Single()
-
-    Public hpern() As Integer
-
-    Public frac_nh4() As Single
-
     Private Sub control_fa_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim a(20) As Integer

@@ -71,8 +71,8 @@ Partial Public Class all_forms
             file.writeline("")
 
             For ijk = 1 To n_rotation
-                nn1 = N(ijk)
-                pp1 = p(ijk)
+                nn1 = fertilizer_1.N(ijk)
+                pp1 = fertilizer_1.p(ijk)
                 kk1 = fertilizer_1.k(ijk)
                 nr1 = crop_name(ijk) & ":   " & Str(Round(nn1 / u2)) & "  " & vs(75) & " " & Str(Round(pp1 / u2)) &
                  "  " & vs(76) & " " & Str(Round(kk1 / u2)) & "  " & vs(77)
@@ -132,8 +132,8 @@ Partial Public Class all_forms
 
             For ijk = 1 To n_rotation
 
-                nn1 = N(ijk)
-                pp1 = p(ijk)
+                nn1 = fertilizer_1.N(ijk)
+                pp1 = fertilizer_1.p(ijk)
                 kk1 = fertilizer_1.k(ijk)
 
                 ' Per-crop reset of the mix table and the chosen names. ind, nr and ar_prc are not

@@ -147,47 +147,20 @@ Partial Public Class all_forms
     Friend WithEvents Column7 As DataGridViewTextBoxColumn
     Friend WithEvents Check_burn As DataGridViewCheckBoxColumn
 
-    ''' <summary>
-    ''' The array fields declared from here on hold Nothing until they are ReDim'd or assigned.
-    ''' Reading Length or indexing one before that throws a NullReferenceException, and UBound does
-    ''' the same.
-    ''' </summary>
-    Public type_name() As String
     Public n_types As String
-    Public lname() As String
-    Public latin_name() As String
-    Public crops_per_type() As Integer
     Public n_rotation As Integer
     Public tillage As Integer
-    Public n_crop_rot() As Integer
-    Public burning() As Integer
     ''' <summary>
     ''' Being a form-level field, i keeps its value between calls and is shared by every member of
     ''' the form that uses it. A method that changes it also changes it for any caller using it at
     ''' the time.
     ''' </summary>
     Public i As Integer
-    Public cv() As Integer
-    Public ind_f() As Integer
-    Public incorporate() As Integer
-    Public incorporate_b() As Integer
     Public i_n_rotation As Integer
-    Public crop_rot() As String
-    Public name_crop() As String
-    Public type_crop() As String
-    Public harvested() As String
-    Public residue() As String
-    Public crop_type() As String
-    Public crop_name() As String
-    Public vs() As String
     ''' <summary>
     ''' The default is False until something sets it.
     ''' </summary>
     Public soil_analysis As Boolean
-    Public N_min() As Single
-    Public N_max() As Single
-    Public hi_est() As Single
-    Public fres_est() As Single
     ''' <summary>
     ''' Single fields default to zero and keep about seven significant digits. Large sums can
     ''' therefore lose their smaller terms.
@@ -200,48 +173,15 @@ Partial Public Class all_forms
     Public delta_f As Single
     Public nlossp As Single
     Public orgc As Single
-    Public mw_p As Single
-    Public mw_k As Single
-    Public mw_ca As Single
-    Public mw_mg As Single
     Public icase As Integer
     Public P_conc_soil As Single
     Public K_conc_soil As Single
     Public fnac1 As Single
     Public fnac2 As Single
     Public n_type_soil As Integer
-    Public N_fix_code() As Integer
-    Public n_fix_c() As Integer
     Public strategy As Integer
     Public n_crops As Integer
-    Public dm_h() As Single
-    Public dm_r() As Single
-    Public n_h() As Single
-    Public p_h() As Single
-    Public k_h() As Single
-    Public n_r() As Single
-    Public p_r() As Single
-    Public k_r() As Single
     Public som As Single
-    Public mg_h() As Single
-    Public ca_h() As Single
-    Public s_h() As Single
-    Public mg_r() As Single
-    Public ca_r() As Single
-    Public s_r() As Single
-    Public cn() As Single
-    Public cp() As Single
-    Public ck() As Single
-    Public cca() As Single
-    Public cmg() As Single
-    Public cs() As Single
-    Public cnz() As Single
-    Public cpz() As Single
-    Public ckz() As Single
-    Public ccaz() As Single
-    Public cmgz() As Single
-    Public csz() As Single
-    Public price_fertz() As Single
     ''' <summary>
     ''' These running totals start at zero only when the form instance is created. Nothing in this
     ''' declaration resets them, so a repeated calculation keeps whatever was left in them.
@@ -253,35 +193,19 @@ Partial Public Class all_forms
     Public cum_p_rot As Single
     Public cum_k_rot As Single
     Public cec As Single
-    Public type_fert() As Integer
-    Public type_fertz() As Integer
-    ''' <summary>
-    ''' numf and order are two-dimensional. ReDim Preserve can resize only their second dimension;
-    ''' changing the first drops the contents.
-    ''' </summary>
-    Public numf(,) As Integer
     Public ijk As Integer
     Public number_fertilizer_list As Integer
-    Public order(,) As Integer
-    Public hpern() As Integer
-    Public limeperq() As Integer
     Public jl As Integer
-    Public organic_code() As Integer
-    Public name_fert() As String
-    Public name_fertz() As String
-    Public fertil() As String
     Public ydm As Single
     Public rdm As Single
     Public harvest_index As Single
     Public fresfield As Single
     Public ece As Single
     Public sum_h As Single
-    Public delta_h() As Single
     Public sum_n As Single
     Public n_leach As Single
     Public frac_fix As Single
     Public sum_l As Single
-    Public frac_nh4() As Single
     Public sum_pf As Single
     Public sum_kf As Single
 End Class
