@@ -4,7 +4,7 @@ Imports System.Math
 Partial Public Class all_forms
     Inherits System.Windows.Forms.Form
 
-    Private Sub combobox_fertilizers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub combobox_fertilizers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_fertilizers.SelectedIndexChanged
         Dim Q_p(200) As Integer
         Dim Q_k(20) As Integer
         Dim Q_n(20) As Integer
@@ -77,22 +77,22 @@ Partial Public Class all_forms
 
     End Sub
 
-    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Process.Start(vs(123))
     End Sub
 
 
-    Private Sub LinkLabel2_LinkClicked_1(ByVal sender As System.Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked_1(ByVal sender As System.Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Process.Start(vs(123))
     End Sub
 
-    Private Sub soil_type_num_cb_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub soil_type_num_cb_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soil_type_num_cb.SelectedIndexChanged
         ' CEC_typ is 1-based. NumericUpDown.Value throws if the typical value falls outside
         ' the control's Minimum and Maximum.
         CEC_nad.Value = CEC_typ(soil_type_num_cb.SelectedIndex + 1)
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         ' The running sums must be zeroed along with the tables, or the next coverage check
         ' would still count fertilizers that have been removed.
         cum_n = 0
@@ -152,11 +152,11 @@ Partial Public Class all_forms
     ''' <summary>
     ''' End stops the process at once, without raising form closing events.
     ''' </summary>
-    Private Sub Button1b_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1b_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1b.Click
         End
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         ' Restart starts a new instance with the same command line, which discards all entered
         ' data.
         Application.Restart()
@@ -179,7 +179,7 @@ Partial Public Class all_forms
     End Sub
 
 
-    Private Sub climate_clb_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub climate_clb_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles climate_clb.SelectedIndexChanged
         Dim j_cl As Integer
         Dim i_cl As Integer
         j_cl = climate_clb.SelectedIndex
@@ -208,7 +208,7 @@ Partial Public Class all_forms
         Process.Start("manual_fertilicalc.pdf")
     End Sub
 
-    Private Sub strat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub strat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles strat.SelectedIndexChanged
         Dim j_cl As Integer
         Dim i_cl As Integer
 
@@ -233,11 +233,11 @@ LLASASA:
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Application.Restart()
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Process.Start(vs(123))
     End Sub
 
@@ -279,7 +279,7 @@ LLASASA:
     End Sub
 
 
-    Private Sub combobox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub combobox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
         'make ListBox3 blank first
         ListBox3.Items.Clear()
@@ -295,7 +295,7 @@ LLASASA:
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Dim bs As String = "0"
 
@@ -367,7 +367,7 @@ LLASASA:
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         Dim dang3 As String
         Dim header_line As String

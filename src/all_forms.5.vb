@@ -9,7 +9,7 @@ Partial Public Class all_forms
     ''' estimates N losses and balances, adds rows to the result grids and appends a report to
     ''' results.txt in the current directory.
     ''' </summary>
-    Private Sub Button3b_Click(sender As Object, e As EventArgs)
+    Private Sub Button3b_Click(sender As Object, e As EventArgs) Handles Button3b.Click
 
 
         Dim j As Integer
