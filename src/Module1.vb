@@ -52,7 +52,7 @@ Module fertilizer_1
     Public ca(20) As Single
     Public mg(20) As Single
     Public s(20) As Single
-    Public n_fert_i(9, 9) As Single
+    Public n_fert_i(20, 9) As Single
     Public n_kg_crop(20) As Single
     Public n_kg_min(20) As Single
     Public ca_harv(200) As Single
@@ -278,8 +278,6 @@ Module fertilizer_1
                 If n_kg_fert < 0 Then
                     n_kg_fert = 0
                 End If
-                ' n_fert_i has bounds 9 by 9, so a rotation longer than nine years raises an index
-                ' error here, although the other yearly arrays allow 20.
                 n_fert_i(yr, i_cvy) = n_kg_fert
                 i_cvy = i_cvy + 1
             Loop

@@ -41,7 +41,6 @@ Partial Public Class all_forms
 
         Dim name_sum() As String
         Dim text3(), text4(), text5() As String
-        Dim icrf() As Integer
         Dim ca_n, mg_n, s_n, pp2o_charge, kp2o_charge As Single
 
         ' Run counter printed in the report header, so repeated runs can be told apart in the
@@ -136,8 +135,8 @@ Partial Public Class all_forms
                 pp1 = fertilizer_1.p(ijk)
                 kk1 = fertilizer_1.k(ijk)
 
-                ' Per-crop reset of the mix table and the chosen names. ind, nr and ar_prc are not
-                ' reset here.
+                ' Per-crop reset of the mix table, the chosen names and the product amounts. ind
+                ' and ar_prc are not reset here.
                 For j = 1 To 8
                     For k = 0 To 4
                         frac_muc_m(j, k) = 0
@@ -145,6 +144,7 @@ Partial Public Class all_forms
                     Next
                     n_type_fert(j) = 0
                 Next
+                ReDim nr(3)
 
                 ' Groups the grid's fertilizers by type: n_type_fert(t) counts them and
                 ' n_current_fert(t, i) holds the i-th. Types must lie in 1 to 8, with at most 30
@@ -1235,11 +1235,11 @@ aa2:            For j = 1 To 1
                     End If
                 Next
 
-                ' Twelve values in DataGridView_result column order; each element fills one cell.
-                ' text3, text4 and text5 follow the same rule for their grids.
+                ' Ten values in DataGridView_result column order; each element fills one cell. The
+                ' lime need and the N loss have their own grids (dgv6, dgv4). text3, text4 and text5
+                ' follow the same rule for their grids.
                 name_sum = New String() {crop_name(ijk), name_ch(0), nr(0), name_ch(1), nr(1), name_ch(2), nr(2), _
-                                 name_ch(3), nr(3), Str(Round(cost * u3)), Str(Round(delta_h(ijk))), _
-                                 Str(Round(sum_re))}
+                                 name_ch(3), nr(3), Str(Round(cost * u3))}
                 text3 = New String() {crop_name(ijk), Str(Round(sumlain / u2)), Str(Round(sumips / u2)), _
                                   Str(Round(sumlipsy / u2)), Str(Round(sum_re / u2))}
                 text4 = New String() {Str(Round(delta_h(ijk) / u2))}
@@ -1336,7 +1336,7 @@ aa2:            For j = 1 To 1
             For ijk = 1 To n_rotation
 
 
-                If icrf(ijk) > 0 Then
+                If cv(ijk) > 0 Then
                     file.writeline("")
 
                     file.writeline("*** " & vs(89) & " " & crop_name(ijk))
@@ -1350,7 +1350,7 @@ aa2:            For j = 1 To 1
                     nr3 = vs(91) & "  " & Str(Round(n_fert_i(ijk, 8) / u2)) & "  " & vs(75)
                     file.writeline(nr3)
                     file.writeline("")
-                    file.writeline(vs(92) & "  " & Str(Round(n_fert_i(ijk, 2) / u2)) & "  " & vs(75))
+                    file.writeline(vs(92) & "  " & Str(Round(n_fert_i(ijk, 5) / u2)) & "  " & vs(75))
                     file.writeline("")
 
                 End If
