@@ -100,6 +100,46 @@ Public Module FormDriver
         Throw New TimeoutException("no message box was shown")
     End Function
 
+    ''' <summary>Runs the step on the form's thread without waiting for it (for a modal box).</summary>
+    Public Sub Later(stepOnUi As Action)
+        pump.BeginInvoke(stepOnUi)
+    End Sub
+
+    ''' <summary>Chooses each crop in the list and presses +, then types its yield and CV.</summary>
+    Public Sub AddCrops(f As all_forms, ParamArray cropYieldCv As String())
+        For Each entry In cropYieldCv
+            Dim parts = entry.Split(" "c)
+            f.ComboBox1.SelectedItem = parts(0)
+            f.Button1.PerformClick()
+            Dim row = f.ListBox2.Items.Count - 1
+            f.Crop_info(1, row).Value = parts(1)
+            If parts.Length > 2 Then f.Crop_info(2, row).Value = parts(2)
+        Next
+    End Sub
+
+    ''' <summary>Soil P and K, a strategy (1 to 4), then ▶ (nutrient requirements).</summary>
+    Public Sub Requirements(f As all_forms, pSoil As Integer, kSoil As Integer, strategy As Integer)
+        f.TabControl1.SelectedIndex = 0
+        f.P_soil.Value = pSoil
+        f.K_soil.Value = kSoil
+        f.strat.SelectedIndex = strategy - 1
+        f.Button2.PerformClick()
+    End Sub
+
+    ''' <summary>Chooses the fertilizers, then presses the rates button.</summary>
+    Public Sub Rates(f As all_forms, ParamArray fertilizers As String())
+        For Each product In fertilizers
+            f.ComboBox_fertilizers.SelectedItem = product
+        Next
+        f.Button3b.PerformClick()
+    End Sub
+
+    ''' <summary>The grid's rows (without the new-row line), each cell trimmed.</summary>
+    Public Function Rows(grid As DataGridView) As String()()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).
+            Select(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Trim(CStr(c.Value))).ToArray()).ToArray()
+    End Function
+
     Public Function ResourceLines(text As String) As String()
         Return text.Split({Environment.NewLine}, StringSplitOptions.None)
     End Function
