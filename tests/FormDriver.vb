@@ -31,8 +31,7 @@ Public Module FormDriver
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
                                 pump = New Control()
-                                pump.CreateControl()
-                                Dim h = pump.Handle
+                                Dim handle = pump.Handle
                                 ready.Set()
                                 Application.Run()
                             End Sub)
@@ -70,6 +69,8 @@ Public Module FormDriver
         Dim folder = Path.Combine(Path.GetTempPath(), "fertilizercalc-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Environment.CurrentDirectory = folder
+        ' A new process starts with the module's arrays empty; n_kg_fix is only written for
+        ' N-fixing crops, so a crop of an earlier test would otherwise leave its value behind.
         Array.Clear(fertilizer_1.n_kg_fix, 0, fertilizer_1.n_kg_fix.Length)
         OnUi(Sub()
                  For Each other In Application.OpenForms.Cast(Of Form)().ToList()
