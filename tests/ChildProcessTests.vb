@@ -1,7 +1,12 @@
 ''' <summary>Restart and exit, each pressed in a program started as a child process.</summary>
 Public Class ChildProcessTests
-    Private Function RunChild(button As String, marker As String) As Process
-        Return Process.Start(New ProcessStartInfo("mono", """" & GetType(ChildProcess).Assembly.Location & """ " & button & " """ & marker & """") With {.UseShellExecute = False})
+    ''' <summary>Runs the child, which presses the button; True when it ended within a minute.</summary>
+    Private Function RunChild(button As String, marker As String) As Boolean
+        Using child = Process.Start(New ProcessStartInfo("mono", """" & GetType(ChildProcess).Assembly.Location & """ " & button & " """ & marker & """") With {.UseShellExecute = False})
+            Dim ended = child.WaitForExit(60000)
+            If Not ended Then child.Kill()
+            Return ended
+        End Using
     End Function
 
     <Theory>
@@ -11,11 +16,7 @@ Public Class ChildProcessTests
     Public Sub RestartStartsTheProgramAgain(button As String)
         Dim marker = Path.GetTempFileName()
         File.Delete(marker)
-        Using child = RunChild(button, marker)
-            Dim ended = child.WaitForExit(60000)
-            If Not ended Then child.Kill()
-            Assert.True(ended, "the program closes to start again")
-        End Using
+        Assert.True(RunChild(button, marker), "the program closes to start again")
         For wait = 1 To 600
             If File.Exists(marker) AndAlso File.ReadAllText(marker) <> "" Then Exit For
             Thread.Sleep(100)
@@ -27,11 +28,7 @@ Public Class ChildProcessTests
     Public Sub ExitEndsTheProgram()
         Dim marker = Path.GetTempFileName()
         File.Delete(marker)
-        Using child = RunChild("Button1b", marker)
-            Dim ended = child.WaitForExit(60000)
-            If Not ended Then child.Kill()
-            Assert.True(ended, "exit ends the program")
-        End Using
+        Assert.True(RunChild("Button1b", marker), "exit ends the program")
         Thread.Sleep(3000)
         Assert.False(File.Exists(marker), "exit does not start the program again")
     End Sub
