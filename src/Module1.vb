@@ -155,7 +155,7 @@ Module fertilizer_1
             n_max(yr) = all_forms.n_x(yr) / 100
             crop_name(yr) = all_forms.crop_name(yr)
             ' A zero residue content is raised to a small floor, so the residue terms below stay
-            ' positive.
+            ' positive. The Trees branch tests the form's own value, which is not raised.
             If P_res(yr) = 0 Then
                 P_res(yr) = 0.001
             End If
@@ -264,7 +264,7 @@ Module fertilizer_1
                             n_kg_fert = 0
                         End If
                     End If
-                ElseIf n_res(yr) = 0 Then
+                ElseIf all_forms.n_res(yr) = 0 Then
                     n_kg_fert = h_rcv * (n_min_x + phc * (1 - h_i(yr)) / h_i(yr) * 0.01 * (1 - 0.5 * (1 - burn) * fres(y1) * tillage)) / phc2
                 Else
                     n_kg_fert = (N_balance + (1 + ClimateRisk) * (n_h_rcv + n_r_rcv) - (1 - burn) * ant * fres(y1) * n_r_rcvp - ClimateRisk * (n_h_rcvp + n_r_rcvp) - Ra_) / (1 - Beta_)

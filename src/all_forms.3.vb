@@ -426,10 +426,10 @@ LLASASA:
                 i = i + 1
                 Dim chk As DataGridViewCheckBoxCell = DirectCast(r.Cells(Check_burn.Name), DataGridViewCheckBoxCell)
 
+                ' Every row is set anew, so a box unchecked since the last run counts as unburnt.
+                burning(i) = 0
                 If chk.Value IsNot Nothing Then
                     If chk.Value = True Then
-                        ' Only checked rows are set. Unchecked rows keep whatever value
-                        ' burning already held.
                         burning(i) = 1
                     End If
                 End If
@@ -485,9 +485,11 @@ LLASASA:
             outputFile.WriteLine("")
 
             n_type_soil = soil_type_num_cb.SelectedIndex + 1
-            ' soil_analysis is only ever set to True here, never back to False.
+            ' soil_analysis is True only while a soil P value is entered.
             If P_conc_soil <> 0 Then
                 soil_analysis = True
+            Else
+                soil_analysis = False
             End If
 
             outputFile.WriteLine(vs(17) & "  " & soil_textures(n_type_soil))

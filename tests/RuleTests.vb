@@ -65,6 +65,9 @@ Public Class RuleTests
         Dim after = Rows(f.dgv1).Skip(2).Select(Function(r) CInt(r(2))).ToArray()
         Assert.Equal(before(0), after(0))
         Assert.True(after(1) > before(1), "maize gets no N from the burnt wheat straw")
+        OnUi(Sub() f.Crop_info(9, 0).Value = False)
+        Need(f, 2, 10, 100)
+        Assert.Equal(before, Rows(f.dgv1).Skip(4).Select(Function(r) CInt(r(2))).ToArray())
     End Sub
 
     <Fact>
