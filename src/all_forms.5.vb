@@ -112,7 +112,8 @@ Partial Public Class all_forms
                 ckz(j) = fert_info(4, j - 1).Value.ToString / 100
 
                 ' ijk is reused as a 1-based row counter to find row j; the rotation loop below
-                ' resets it.
+                ' resets it. A box unchecked since the last run leaves the product on the surface.
+                incorporate(j) = 0
                 ijk = 0
                 For Each rwv As DataGridViewRow In fert_info.Rows
                     ijk = ijk + 1
@@ -135,8 +136,8 @@ Partial Public Class all_forms
                 pp1 = fertilizer_1.p(ijk)
                 kk1 = fertilizer_1.k(ijk)
 
-                ' Per-crop reset of the mix table, the chosen names and the product amounts. ind
-                ' and ar_prc are not reset here.
+                ' Per-crop reset of the mix table, the chosen names, the product amounts, the
+                ' compound size and its N surplus. ind and ar_prc are not reset here.
                 For j = 1 To 8
                     For k = 0 To 4
                         frac_muc_m(j, k) = 0
@@ -145,6 +146,8 @@ Partial Public Class all_forms
                     n_type_fert(j) = 0
                 Next
                 ReDim nr(3)
+                pha_denom = 0
+                deltan = 0
 
                 ' Groups the grid's fertilizers by type: n_type_fert(t) counts them and
                 ' n_current_fert(t, i) holds the i-th. Types must lie in 1 to 8, with at most 30
@@ -952,9 +955,9 @@ bb:
                     End If
 
                     nr(0) = Str(Round(pha_denom))
-                    fnc(0) = price_fert(ind_best)
 
                     If ind_best <> 999 Then
+                        fnc(0) = price_fert(ind_best)
                         name_ch(0) = name_fert(ind_best)
                         ind_f(0) = ind_best
                         If nn1 - pha_denom * pno_c > 0 Then
@@ -1119,7 +1122,7 @@ aa2:            For j = 1 To 1
 
 
                             If pha2p <> 0 Then
-                                delta_f = pha2p / cn(jl) / 100 - Val(nr(j))
+                                delta_f = pha2p / (cn(jl) / 100) - Val(nr(j))
 
                                 ' The product amount is raised to the gross quantity. For example,
                                 ' 127.4 kg N at 46% N gives 277.
@@ -1206,8 +1209,8 @@ aa2:            For j = 1 To 1
                     frac_ca = 1
                 Else
                     ' Otherwise frac_ca is 10% of each product's NH4 N, taken over all fertilizer
-                    ' N.
-                    frac_ca = fnac1 / fnac2
+                    ' N, and 0 when the crop gets no fertilizer N.
+                    If fnac2 <> 0 Then frac_ca = fnac1 / fnac2 Else frac_ca = 0
                 End If
 
 
@@ -1228,7 +1231,7 @@ aa2:            For j = 1 To 1
                     If Val(nr(j)) > 0 Then
                         nr(j) = Str(Round(Val(nr(j)) / u2))
 
-                        cost = cost + Val(nr(j)) / u2 * fnc(j)
+                        cost = cost + Val(nr(j)) * fnc(j)
                     Else
                         nr(j) = ""
                         name_ch(j) = ""

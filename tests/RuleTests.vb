@@ -84,7 +84,7 @@ Public Class RuleTests
     ''' <summary>Volatilisation, denitrification, leaching, total N loss and lime for wheat.</summary>
     Private Function Losses(product As String, Optional ph As Integer = 7, Optional cec As Integer = 80,
                             Optional tillage As Boolean = True, Optional incorporated As Boolean = False,
-                            Optional texture As Integer = 2) As Integer()
+                            Optional texture As Integer = 2, Optional surfaceAgain As Boolean = False) As Integer()
         Dim f = StartForm()
         Dim row As String() = Nothing
         Dim lime As String = Nothing
@@ -98,8 +98,13 @@ Public Class RuleTests
                  f.ComboBox_fertilizers.SelectedItem = product
                  f.fert_info(8, 0).Value = incorporated
                  f.Button3b.PerformClick()
-                 row = Rows(f.dgv4)(0)
-                 lime = Rows(f.dgv6)(0)(0)
+                 If surfaceAgain Then
+                     f.fert_info(8, 0).Value = False
+                     f.TabControl1.SelectedIndex = 1
+                     f.Button3b.PerformClick()
+                 End If
+                 row = Rows(f.dgv4).Last()
+                 lime = Rows(f.dgv6).Last()(0)
              End Sub)
         Return {CInt(row(1)), CInt(row(2)), CInt(row(3)), CInt(row(4)), CInt(lime)}
     End Function
@@ -110,6 +115,7 @@ Public Class RuleTests
         Assert.True(urea.Take(3).All(Function(v) v > 0))
         Assert.InRange(urea(0) + urea(1) + urea(2), urea(3) - 1, urea(3) + 1)
         Assert.True(Losses("Urea", incorporated:=True)(0) < urea(0), "incorporation cuts volatilisation")
+        Assert.Equal(urea, Losses("Urea", incorporated:=True, surfaceAgain:=True))
         Assert.True(Losses("Urea", ph:=8)(0) > urea(0), "volatilisation rises above pH 7")
         Dim highCec = Losses("Urea", cec:=300)(0)
         Assert.True(highCec < urea(0))
