@@ -380,6 +380,7 @@ Partial Class all_forms
         '
         'CEC_nad
         '
+        Me.CEC_nad.DecimalPlaces = 1
         Me.CEC_nad.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CEC_nad.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
         Me.CEC_nad.Location = New System.Drawing.Point(312, 477)
