@@ -110,7 +110,6 @@ Module fertilizer_1
         Dim yr As Integer
         Dim y1 As Integer
         Dim i_cvy As Integer
-        Dim path As String
         Dim i_soil As Integer
         Dim cv_zi() As Single = {0, -1.29, -0.84, -0.525, -0.25, 0, 0.25, 0.525, 0.84, 1.29}
         Dim N_balance As Single = 10
@@ -125,7 +124,6 @@ Module fertilizer_1
         Dim ant, n_kg_fert As Single
         Dim P_fac, P_remov, Pmax1 As Single
         Dim k_remov, k_limit, Kmax1 As Single
-        path = CurDir()
         n_rotation = all_forms.n_rotation
         tillage = all_forms.tillage
         som = all_forms.som

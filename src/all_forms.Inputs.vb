@@ -5,10 +5,6 @@ Partial Public Class all_forms
     Inherits System.Windows.Forms.Form
 
     Private Sub combobox_fertilizers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_fertilizers.SelectedIndexChanged
-        Dim Q_p(200) As Integer
-        Dim Q_k(20) As Integer
-        Dim Q_n(20) As Integer
-
         Dim value As Integer
         value = 1
         Dim cn_r As String
@@ -65,8 +61,6 @@ Partial Public Class all_forms
                 End If
             End If
         End If
-        Dim count_list_selected As Integer
-        count_list_selected = listbox_selectedb.Items.Count
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -304,10 +298,7 @@ LLASASA:
         Dim k_h_n As String
 
 
-        Dim nt As Integer
         Dim crop_x As Integer
-
-        nt = crops_per_type(crop_x)
 
         Dim hi_s As Single
         Dim fres_s As Single

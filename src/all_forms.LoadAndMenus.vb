@@ -3,7 +3,6 @@ Partial Public Class all_forms
 
     Private Sub control_fa_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim a(20) As Integer
         Dim s As String
         Dim k As Integer
 

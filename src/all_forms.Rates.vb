@@ -20,7 +20,6 @@ Partial Public Class all_forms
         Dim j_dif, j_current_fert As Integer
         Dim ind_best As Integer
         Dim ind(8) As Integer
-        Dim table_fx(6) As Single
         Dim ind_overall As Integer
         Dim soil_disturbance, soil_organic, clima_type, drainclass As Integer
         Dim phh, cultivated, surface, cec_p, clima_type1 As Integer
@@ -29,19 +28,17 @@ Partial Public Class all_forms
         Dim frac_muc_m(8, 4) As Single
         Dim ar_prc(8) As Single
         Dim fna, pha_denom, delta, delta_min As Single
-        Dim ppt, k2ot, nt, pno_c, pp2o_c, kp2o_c, fnac As Single
+        Dim ppt, k2ot, nt, pno_c, fnac As Single
         Dim name_i(8, 4) As String
         Dim name_ch(7) As String
         Dim nr(3) As String
-        Dim nr1, nr2, nr3, text6 As String
+        Dim nr1, text6 As String
         Dim deltan, alpha, pha2, pha3 As Single
-        Dim ar_min(9) As Single
         Dim ca1, synch, pha2p, sum_re, sumlipsy, cost As Single
         Dim fnc(8) As Single
 
         Dim name_sum() As String
         Dim text3(), text4(), text5() As String
-        Dim ca_n, mg_n, s_n, pp2o_charge, kp2o_charge As Single
 
         ' Run counter printed in the report header, so repeated runs can be told apart in the
         ' appended file.
@@ -54,7 +51,7 @@ Partial Public Class all_forms
             fnc(ijk) = 0
         Next
 
-        Dim cazoq, cmgoq, soq, junity, junitm, junits, frac_ca As Single
+        Dim junity, junitm, junits, frac_ca As Single
         Dim sumips, sumlain, fracvol, fdeni1, frac_volat, sumlips, pinc, kinc As Single
 
         ' True opens the file for appending: every run adds to results.txt and nothing is
@@ -187,7 +184,6 @@ Partial Public Class all_forms
                     ind_f(1) = ind(j_dif)
 
 
-                    ar_min(j_dif) = ar1
                     incorporate_b(1) = incorporate(ind_best)
                 End If
 
@@ -236,7 +232,6 @@ aa1:
                                     nr(2) = Str(Round(pp1 / cpz(ind(j_dif))))
 
 
-                                    ar_min(j_dif) = ar1
                                     incorporate_b(2) = incorporate(ind_best)
 
                                 End If
@@ -278,7 +273,6 @@ aa1:
                                         ind_f(3) = ind(j_dif)
 
 
-                                        ar_min(j_dif) = ar1
                                         incorporate_b(3) = incorporate(ind_best)
 
                                     End If
@@ -403,7 +397,6 @@ aa1:
                                     ind_f(1) = ind(1)
                                     ind_f(2) = ind(2)
                                     ind_f(3) = ind(3)
-                                    ar_min(j_dif) = ar1
                                     fna = ar1
                                     GoTo bb
                                 End If
@@ -516,7 +509,6 @@ aa1:
                                     ind_f(1) = ind(1)
                                     ind_f(2) = ind(2)
                                     ind_f(3) = ind(3)
-                                    ar_min(j_dif) = ar1
                                     fna = ar1
                                     GoTo bb
                                 End If  ' for j_dif = 5
@@ -631,7 +623,6 @@ aa1:
                                     ind_f(1) = ind(1)
                                     ind_f(2) = ind(2)
                                     ind_f(3) = ind(3)
-                                    ar_min(j_dif) = ar1
                                     fna = ar1
                                     GoTo bb
                                 End If  '  for j_dif = 6
@@ -794,8 +785,6 @@ bb:
                                         delta_min = delta
 
                                         pno_c = cnz(ind_best)
-                                        pp2o_c = cpz(ind_best)
-                                        kp2o_c = ckz(ind_best)
                                     End If
                                 Next
                                 ind(j_dif) = ind_best
@@ -812,9 +801,6 @@ bb:
                                 If nn1 - pha_denom * cnz(ind_best) > 0 And n_type_fert(1) > 0 Then
                                     frac_muc_m(j_dif, 1) = (nn1 - pha_denom * cnz(ind_best)) / cnz(ind(1))
 
-                                    ca_n = Round((nn1 - pha_denom * cnz(ind_best)) / cnz(ind(1))) * ccaz(ind(1))
-                                    mg_n = Round((nn1 - pha_denom * cnz(ind_best)) / cnz(ind(1))) * cmgz(ind(1))
-                                    s_n = Round((nn1 - pha_denom * cnz(ind_best)) / cnz(ind(1))) * csz(ind(1))
                                 Else
                                     frac_muc_m(j_dif, 1) = 0
                                     name_ch(1) = ""
@@ -840,8 +826,6 @@ bb:
                                 Else
                                     deltan = nn1 - pha_denom * cnz(ind_best)
                                 End If
-                                pp2o_charge = cpz(ind_best)
-                                kp2o_charge = ckz(ind_best)
 
 
                             End If
@@ -882,10 +866,6 @@ bb:
                                 nt = cn(j_fert) / 100
                                 ppt = cp(j_fert) / 100
                                 k2ot = ck(j_fert) / 100
-
-                                cazoq = cca(j_fert) / 100
-                                cmgoq = cmg(j_fert) / 100
-                                soq = cs(j_fert) / 100
 
                                 ' Without fixation only P and K are fitted. With it, N is fitted
                                 ' too, so nn1 must be non-zero.
@@ -928,8 +908,6 @@ bb:
                                     delta_min = delta
 
                                     pno_c = nt
-                                    pp2o_c = ppt
-                                    kp2o_c = k2ot
                                 End If
                             End If
                         Next
@@ -947,9 +925,6 @@ bb:
                             ind_f(1) = ind(1)
 
                             incorporate_b(1) = incorporate(ind(1))
-                            ca_n = Round((nn1 - pha_denom * pno_c) / cnz(ind(1))) * ccaz(ind(1))
-                            mg_n = Round((nn1 - pha_denom * pno_c) / cnz(ind(1))) * cmgz(ind(1))
-                            s_n = Round((nn1 - pha_denom * pno_c) / cnz(ind(1))) * csz(ind(1))
                         End If
 
                     End If
@@ -982,7 +957,7 @@ bb:
 
 ' Only slot 1, the straight-N product, gets a loss estimate; the compound and the straight P and K
 ' are not adjusted.
-aa2:            For j = 1 To 1
+                For j = 1 To 1
                     If Val(nr(j)) > 0 Then
                         ' If no catalogue name matches, the For loop leaves jl one past
                         ' number_fertilizer_list.
@@ -1116,7 +1091,6 @@ aa2:            For j = 1 To 1
                             ' three sum to sum_re.
                             sumlips = sumlips + pha2p
                             sumips = sumips + pha2p - fnac / (1 - fnl(n_type_soil) - frac_volat)
-                            fdeni1 = sumips / pha2p
                             sumlain = sumlain + pha2p * fracvol / 100
                             sumlipsy = sumlipsy + pha2p * fnl(n_type_soil)
 
@@ -1346,12 +1320,10 @@ aa2:            For j = 1 To 1
                     file.writeline("")
 
 
-                    nr2 = vs(90) & "  " & Str(Round(n_fert_i(ijk, 2) / u2)) & "  " & vs(75)
-                    file.writeline(nr2)
+                    file.writeline(vs(90) & "  " & Str(Round(n_fert_i(ijk, 2) / u2)) & "  " & vs(75))
                     file.writeline("")
 
-                    nr3 = vs(91) & "  " & Str(Round(n_fert_i(ijk, 8) / u2)) & "  " & vs(75)
-                    file.writeline(nr3)
+                    file.writeline(vs(91) & "  " & Str(Round(n_fert_i(ijk, 8) / u2)) & "  " & vs(75))
                     file.writeline("")
                     file.writeline(vs(92) & "  " & Str(Round(n_fert_i(ijk, 5) / u2)) & "  " & vs(75))
                     file.writeline("")
