@@ -267,9 +267,7 @@ Module fertilizer_1
                 Else
                     n_kg_fert = (N_balance + (1 + ClimateRisk) * (n_h_rcv + n_r_rcv) - (1 - burn) * ant * fres(y1) * n_r_rcvp - ClimateRisk * (n_h_rcvp + n_r_rcvp) - Ra_) / (1 - Beta_)
                 End If
-                ' The nitrate value goes through a string and is converted back to a number
-                ' implicitly.
-                n_kg_fert = n_kg_fert - all_forms.irrigation(yr) * all_forms.nno3_nad.Value.ToString / 1000
+                n_kg_fert = n_kg_fert - all_forms.irrigation(yr) * all_forms.nno3_nad.Value / 1000
 
 
                 ' A negative balance means no fertilizer is needed, so it is clamped to zero.

@@ -35,7 +35,7 @@ Partial Public Class all_forms
             t2 = t(k).Split(",")
             name_crop(k) = Trim(t2(0))
             latin_name(k) = Trim(t2(1))
-            type_crop(k) = (Trim(t2(2)))
+            type_crop(k) = Trim(t2(2))
             harvested(k) = Trim(t2(3))
             dm_h(k) = Val(t2(4))
             n_h(k) = Val(t2(5))
@@ -399,7 +399,7 @@ Partial Public Class all_forms
         show_memo.Text = reader.ReadToEnd
         reader.Close()
         reader.Dispose()
-        show_memo_form.Text = (System.IO.Path.GetFileName(wku))
+        show_memo_form.Text = System.IO.Path.GetFileName(wku)
         show_memo_form.Show()
         show_memo.Focus()
         ' This puts the caret after the last character with nothing selected.
@@ -459,9 +459,9 @@ Partial Public Class all_forms
             ' puts a leading space before non-negative numbers, so 46 shows as " 46". For example,
             ' with p = 20 and u2 = 1, the sixth cell is 2.29 × 20 = 45.8, shown as " 46". The row
             ' has 7 cells, so dgv1 needs at least 7 columns.
-            Dim row1() As String = {fertilizer_1.crop_name(k), Str(Math.Round(CDbl(i / u1), u)), Str(Math.Round(CDbl(fertilizer_N / u2))), Str(Math.Round(CDbl(fertilizer_p / u2))),
-                              Str(Math.Round(CDbl(fertilizer_k / u2))), Str(Math.Round(CDbl(2.29 * fertilizer_p / u2))),
-                              Str(Math.Round(CDbl(1.2047 * fertilizer_k / u2)))}
+            Dim row1() As String = {fertilizer_1.crop_name(k), Str(Math.Round(i / u1, u)), Str(Math.Round(fertilizer_N / u2)), Str(Math.Round(fertilizer_p / u2)),
+                              Str(Math.Round(fertilizer_k / u2)), Str(Math.Round(2.29 * fertilizer_p / u2)),
+                              Str(Math.Round(1.2047 * fertilizer_k / u2))}
 
             dgv1.Rows.Add(row1)
 
