@@ -1161,10 +1161,10 @@ bb:
                     End If
 
 
-                    ' Dividing by 14, the molar mass of N, turns kg N into kmol N.
-                    sum_h = sum_h + hpern(jl) * Val(nr(j)) * cn(jl) / 100 / 14
-                    sum_l = sum_l + cn(jl) / 100 * Val(nr(j)) / 14 * fnl(n_type_soil)
-                    sum_n = sum_n + Val(nr(j)) / 14 * cn(jl) / 100
+                    ' Dividing by mw_n, the molar mass of N, turns kg N into kmol N.
+                    sum_h = sum_h + hpern(jl) * Val(nr(j)) * cn(jl) / 100 / mw_n
+                    sum_l = sum_l + cn(jl) / 100 * Val(nr(j)) / mw_n * fnl(n_type_soil)
+                    sum_n = sum_n + Val(nr(j)) / mw_n * cn(jl) / 100
                     sum_pf = sum_pf + Val(nr(j)) * cp(jl) / 100
                     sum_kf = sum_kf + Val(nr(j)) * ck(jl) / 100
                     ' junity, junitm and junits are never reset per crop. They run over the whole
@@ -1192,8 +1192,8 @@ bb:
 
 
                 frac_fix = n_kg_fix(ijk) / n_kg_crop(ijk)
-                delta_h(ijk) = (sum_h + n_kg_min(ijk) / 14 + n_leach + ece - (1 - frac_fix - frac_ca) * _
-                                n_kg_crop(ijk) / 14) * 50
+                delta_h(ijk) = (sum_h + n_kg_min(ijk) / mw_n + n_leach + ece - (1 - frac_fix - frac_ca) * _
+                                n_kg_crop(ijk) / mw_n) * 50
 
                 cost = 0
 
