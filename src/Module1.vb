@@ -95,12 +95,12 @@ Module fertilizer_1
     Public fnl() As Single = {0, 0.1, 0.07, 0.03, 0, 0, 0}
     Public Sub main()
         Dim P_soil, K_soil, P_target, K_target, K_factor As Single
-        Dim yield_l() As Single = {0, 8, 10, 10, 10, 10, 12}
-        Dim yield_m() As Single = {0, 10, 12, 12, 12, 12, 20}
-        Dim pmax_l() As Single = {0, 100, 150, 150, 150, 150, 200}
-        Dim pmax_m() As Single = {0, 100, 175, 175, 175, 175, 300}
-        Dim kmax_l() As Single = {0, 1.1, 1.1, 1.5, 1.5, 2, 2.5}
-        Dim kmax_m() As Single = {0, 1.2, 1.2, 1.7, 1.7, 2, 5}
+        Dim P_target_l() As Single = {0, 8, 10, 10, 10, 10, 12}
+        Dim P_target_m() As Single = {0, 10, 12, 12, 12, 12, 20}
+        Dim K_target_l() As Single = {0, 100, 150, 150, 150, 150, 200}
+        Dim K_target_m() As Single = {0, 100, 175, 175, 175, 175, 300}
+        Dim K_factor_l() As Single = {0, 1.1, 1.1, 1.5, 1.5, 2, 2.5}
+        Dim K_factor_m() As Single = {0, 1.2, 1.2, 1.7, 1.7, 2, 5}
         ' Indexed by soil type 1 to 6. Index 0 is unused.
         Dim soils() As Single = {0, 1.68, 1.56, 1.43, 1.41, 1.31, 1.21}
         Dim phc As Single = 0.8
@@ -176,13 +176,13 @@ Module fertilizer_1
 
                 ' The targets are reloaded every year, so the P_fac scaling below does not
                 ' compound from year to year.
-                P_target = yield_l(i_soil)
-                K_target = pmax_l(i_soil)
-                K_factor = kmax_l(i_soil)
+                P_target = P_target_l(i_soil)
+                K_target = K_target_l(i_soil)
+                K_factor = K_factor_l(i_soil)
             Else
-                P_target = yield_m(i_soil)
-                K_target = pmax_m(i_soil)
-                K_factor = kmax_m(i_soil)
+                P_target = P_target_m(i_soil)
+                K_target = K_target_m(i_soil)
+                K_factor = K_factor_m(i_soil)
             End If
             ' The rotation is treated as a cycle, so the crop before year 1 is the last crop of
             ' the rotation.
