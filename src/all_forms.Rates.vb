@@ -34,7 +34,7 @@ Partial Public Class all_forms
         Dim nr(3) As String
         Dim nr1, text6 As String
         Dim deltan, alpha, pha2, pha3 As Single
-        Dim ca1, synch, pha2p, sum_re, sumlipsy, cost As Single
+        Dim p_balance, k_balance, pha2p, sum_loss, sum_leach, cost As Single
         Dim fnc(8) As Single
 
         Dim name_sum() As String
@@ -51,8 +51,8 @@ Partial Public Class all_forms
             fnc(ijk) = 0
         Next
 
-        Dim junity, junitm, junits, frac_ca As Single
-        Dim sumips, sumlain, fracvol, fdeni1, frac_volat, sumlips, pinc, kinc As Single
+        Dim ca_balance, mg_balance, s_balance, frac_ca As Single
+        Dim sum_denit, sum_volat, fracvol, fdeni1, frac_volat, sum_gross, pinc, kinc As Single
 
         ' True opens the file for appending: every run adds to results.txt and nothing is
         ' overwritten.
@@ -855,8 +855,8 @@ bb:
                     incorporate_b(0) = 1
                     ' The needs are reduced by the P and K surplus carried from earlier crops. The
                     ' search runs only when both remaining needs are positive.
-                    pinc = pp1 - ca1
-                    kinc = kk1 - synch
+                    pinc = pp1 - p_balance
+                    kinc = kk1 - k_balance
 
 
                     If pinc > 0 And kinc > 0 Then
@@ -949,11 +949,11 @@ bb:
                 End If
 
                 orgc = som / 1.72
-                sumips = 0
-                sumlain = 0
-                sumlipsy = 0
-                sumlips = 0
-                sum_re = 0
+                sum_denit = 0
+                sum_volat = 0
+                sum_leach = 0
+                sum_gross = 0
+                sum_loss = 0
 
 ' Only slot 1, the straight-N product, gets a loss estimate; the compound and the straight P and K
 ' are not adjusted.
@@ -1086,13 +1086,13 @@ bb:
                             (1 - fdeni1 * (1 - frac_volat) / 4)
 
 
-                            ' sumlips is the gross N. sumips is the extra added for fdeni1,
-                            ' sumlain the volatilised share and sumlipsy the leached share; these
-                            ' three sum to sum_re.
-                            sumlips = sumlips + pha2p
-                            sumips = sumips + pha2p - fnac / (1 - fnl(n_type_soil) - frac_volat)
-                            sumlain = sumlain + pha2p * fracvol / 100
-                            sumlipsy = sumlipsy + pha2p * fnl(n_type_soil)
+                            ' sum_gross is the gross N. sum_denit is the extra added for fdeni1,
+                            ' sum_volat the volatilised share and sum_leach the leached share;
+                            ' these three sum to sum_loss.
+                            sum_gross = sum_gross + pha2p
+                            sum_denit = sum_denit + pha2p - fnac / (1 - fnl(n_type_soil) - frac_volat)
+                            sum_volat = sum_volat + pha2p * fracvol / 100
+                            sum_leach = sum_leach + pha2p * fnl(n_type_soil)
 
 
                             If pha2p <> 0 Then
@@ -1101,17 +1101,17 @@ bb:
                                 ' The product amount is raised to the gross quantity. For example,
                                 ' 127.4 kg N at 46% N gives 277.
                                 nr(j) = Str(Round(pha2p / (cn(jl) / 100)))
-                                junits = junits + delta_f * cs(jl) / 100
+                                s_balance = s_balance + delta_f * cs(jl) / 100
                             End If
                         End If
                     End If
                 Next
-                sum_re = sumlain + sumips + sumlipsy
+                sum_loss = sum_volat + sum_denit + sum_leach
 
-                ' nlossp is total loss as a percent of gross N. With no loss it is 0, so sumlips
-                ' is never divided into zero.
-                If sum_re <> 0 Then
-                    nlossp = sum_re / sumlips * 100
+                ' nlossp is total loss as a percent of gross N. With no loss it is 0, so
+                ' sum_gross is never divided into zero.
+                If sum_loss <> 0 Then
+                    nlossp = sum_loss / sum_gross * 100
                 Else
                     nlossp = 0
                 End If
@@ -1167,11 +1167,11 @@ bb:
                     sum_n = sum_n + Val(nr(j)) / mw_n * cn(jl) / 100
                     sum_pf = sum_pf + Val(nr(j)) * cp(jl) / 100
                     sum_kf = sum_kf + Val(nr(j)) * ck(jl) / 100
-                    ' junity, junitm and junits are never reset per crop. They run over the whole
-                    ' rotation and are averaged at the end.
-                    junity = junity + Val(nr(j)) * cca(jl) / 100
-                    junitm = junitm + Val(nr(j)) * cmg(jl) / 100
-                    junits = junits + Val(nr(j)) * cs(jl) / 100
+                    ' ca_balance, mg_balance and s_balance are never reset per crop. They run over
+                    ' the whole rotation and are averaged at the end.
+                    ca_balance = ca_balance + Val(nr(j)) * cca(jl) / 100
+                    mg_balance = mg_balance + Val(nr(j)) * cmg(jl) / 100
+                    s_balance = s_balance + Val(nr(j)) * cs(jl) / 100
 
                     fnac1 = fnac1 + Val(nr(j)) * cn(jl) / 100 * 0.1 * frac_nh4(jl)
 
@@ -1217,8 +1217,8 @@ bb:
                 ' follow the same rule for their grids.
                 name_sum = New String() {crop_name(ijk), name_ch(0), nr(0), name_ch(1), nr(1), name_ch(2), nr(2), _
                                  name_ch(3), nr(3), Str(Round(cost * u3))}
-                text3 = New String() {crop_name(ijk), Str(Round(sumlain / u2)), Str(Round(sumips / u2)), _
-                                  Str(Round(sumlipsy / u2)), Str(Round(sum_re / u2))}
+                text3 = New String() {crop_name(ijk), Str(Round(sum_volat / u2)), Str(Round(sum_denit / u2)), _
+                                  Str(Round(sum_leach / u2)), Str(Round(sum_loss / u2))}
                 text4 = New String() {Str(Round(delta_h(ijk) / u2))}
                 text5 = New String() {Str(Round(nlossp))}
                 'Add data row to current results tables
@@ -1250,7 +1250,7 @@ bb:
 
                 file.WriteLine(nr1)
                 file.WriteLine(vs(98) & " " & Str(Round(delta_h(ijk) / u2)) & " " & vs(81) & " " & vs(99))
-                file.WriteLine("N  " & vs(103) & " " & Str(Round(sum_re / u2)) & " " & vs(81))
+                file.WriteLine("N  " & vs(103) & " " & Str(Round(sum_loss / u2)) & " " & vs(81))
                 file.WriteLine("N  " & vs(103) & " " & Str(Round(nlossp)) & " % ")
 
                 file.WriteLine("")
@@ -1264,14 +1264,14 @@ bb:
                 End If
 
                 'next year
-                ca1 = ca1 + sum_pf - pp1
-                synch = synch + sum_kf - kk1
+                p_balance = p_balance + sum_pf - pp1
+                k_balance = k_balance + sum_kf - kk1
 
 
-                junity = junity - Ca_exported(ijk)
-                junitm = junitm - Mg_exported(ijk)
+                ca_balance = ca_balance - Ca_exported(ijk)
+                mg_balance = mg_balance - Mg_exported(ijk)
                 ' S in residues is counted only in proportion to burning(ijk).
-                junits = junits - S_exported(ijk) - y(ijk) * dmh(ijk) / 100 * (100 - h_i(ijk)) / h_i(ijk) * _
+                s_balance = s_balance - S_exported(ijk) - y(ijk) * dmh(ijk) / 100 * (100 - h_i(ijk)) / h_i(ijk) * _
                          fres(ijk) / 100 * s_res(ijk) / 100 * burning(ijk)
             Next
 
@@ -1281,9 +1281,9 @@ bb:
 
             ' Per-crop averages over the rotation; n_rotation must be at least 1. The line is
             ' written only when the P or K balance is positive.
-            If ca1 > 0 Or synch > 0 Then
-                nr1 = vs(85) & "  " & Str(Round(ca1 / n_rotation / u2)) & "  " & vs(76) & _
-                    ",  " & Str(Round(synch / n_rotation / u2)) & "  " & vs(77)
+            If p_balance > 0 Or k_balance > 0 Then
+                nr1 = vs(85) & "  " & Str(Round(p_balance / n_rotation / u2)) & "  " & vs(76) & _
+                    ",  " & Str(Round(k_balance / n_rotation / u2)) & "  " & vs(77)
 
                 file.WriteLine(nr1)
                 file.WriteLine("")
@@ -1294,8 +1294,8 @@ bb:
             ' The Ca, Mg and S line is written only when CaMgS(1) is set; the dgv2 row below is
             ' always added with all five values.
             If CaMgS(1) = True Then
-                nr1 = vs(85) & "  " & Str(Round(junity / n_rotation / u2)) & "  " & vs(86) & _
-                    ",  " & Str(Round(junitm / n_rotation / u2)) & "  " & vs(87) & ",  " & Str(Round(junits / _
+                nr1 = vs(85) & "  " & Str(Round(ca_balance / n_rotation / u2)) & "  " & vs(86) & _
+                    ",  " & Str(Round(mg_balance / n_rotation / u2)) & "  " & vs(87) & ",  " & Str(Round(s_balance / _
                         n_rotation / u2)) & "  " & vs(88)
 
 
@@ -1303,8 +1303,8 @@ bb:
                 file.WriteLine("")
                 file.WriteLine("")
             End If
-            text4 = New String() {Str(Round(ca1 / n_rotation / u2)), Str(Round(synch / n_rotation / u2)), _
-                          Str(Round(junity / n_rotation / u2)), Str(Round(junitm / n_rotation / u2)), Str(Round(junits /
+            text4 = New String() {Str(Round(p_balance / n_rotation / u2)), Str(Round(k_balance / n_rotation / u2)), _
+                          Str(Round(ca_balance / n_rotation / u2)), Str(Round(mg_balance / n_rotation / u2)), Str(Round(s_balance /
                             n_rotation / u2))}
             dgv2.Rows.Add(text4)
             dgv2.ClearSelection()
