@@ -1,7 +1,7 @@
 Partial Public Class all_forms
     Inherits System.Windows.Forms.Form
 
-    Private Sub control_fa_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub all_forms_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim s As String
         Dim k As Integer
@@ -22,7 +22,7 @@ Partial Public Class all_forms
         u2 = Val(vs(105))
         u3 = Val(vs(106))
 
-        Dim t(), v() As String, o, p, ssss, u, vv, w, x, z, aa As Integer
+        Dim t(), v() As String, soil_disturbance, soil_organic, clima_type, drainclass, phh, cultivated, surface, cec_p As Integer
         Dim t2(), crop_names() As String
         Dim fertilizers() As String
 
@@ -73,11 +73,11 @@ Partial Public Class all_forms
             ' Fields 0 to 3 are whole-number indices into f_denit and field 4 is the value. Val
             ' gives a Double, which is rounded on assignment to the Integer index.
             t2 = v(k).Split(",")
-            o = Val(t2(0))
-            p = Val(t2(1))
-            ssss = Val(t2(2))
-            u = Val(t2(3))
-            f_denit(o, p, ssss, u) = Val(t2(4))
+            soil_disturbance = Val(t2(0))
+            soil_organic = Val(t2(1))
+            clima_type = Val(t2(2))
+            drainclass = Val(t2(3))
+            f_denit(soil_disturbance, soil_organic, clima_type, drainclass) = Val(t2(4))
         Next
 
         s = My.Resources.f_volat
@@ -88,12 +88,12 @@ Partial Public Class all_forms
             ' These assign strings straight to Integers, so text that is not a number throws
             ' InvalidCastException instead of becoming 0 as Val would. A blank trailing line fails
             ' on tes(1).
-            vv = tes(0)
-            w = tes(1)
-            x = tes(2)
-            z = tes(3)
-            aa = tes(4)
-            f_volat(vv, w, x, z, aa) = Val(tes(5))
+            phh = tes(0)
+            cultivated = tes(1)
+            surface = tes(2)
+            cec_p = tes(3)
+            clima_type = tes(4)
+            f_volat(phh, cultivated, surface, cec_p, clima_type) = Val(tes(5))
         Next
 
         P_method_cb.SelectedIndex = 0
@@ -389,17 +389,17 @@ Partial Public Class all_forms
 
         Dim show_memo_form As New Form()
         show_memo_form.Controls.Add(show_memo)
-        Dim wku As String
+        Dim results_path As String
 
         ' The path is resolved against the current working directory, not the program folder, and
         ' it moves if the working directory changes. A missing file makes the StreamReader
         ' constructor throw FileNotFoundException, which is not caught here.
-        wku = CurDir() & "\results.txt"
-        Dim reader As New System.IO.StreamReader(wku)
+        results_path = CurDir() & "\results.txt"
+        Dim reader As New System.IO.StreamReader(results_path)
         show_memo.Text = reader.ReadToEnd
         reader.Close()
         reader.Dispose()
-        show_memo_form.Text = System.IO.Path.GetFileName(wku)
+        show_memo_form.Text = System.IO.Path.GetFileName(results_path)
         show_memo_form.Show()
         show_memo.Focus()
         ' This puts the caret after the last character with nothing selected.
@@ -412,7 +412,7 @@ Partial Public Class all_forms
     End Sub
 
 
-    Private Sub Button4_Click_2(sender As Object, e As EventArgs) Handles Button4b.Click
+    Private Sub Button4b_Click(sender As Object, e As EventArgs) Handles Button4b.Click
         ' This closes and relaunches the whole program, so all entered data is lost and every
         ' resource is loaded again.
         Application.Restart()
