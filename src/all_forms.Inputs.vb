@@ -206,7 +206,7 @@ Partial Public Class all_forms
         Dim j_cl As Integer
         Dim i_cl As Integer
 
-LLASASA:
+set_checks:
         j_cl = strat.SelectedIndex
         For i_cl = 0 To strat.Items.Count - 1
             If i_cl <> j_cl Then
@@ -222,7 +222,7 @@ LLASASA:
         If P_soil.Value = 0 And K_soil.Value = 0 And j_cl <> 3 Then
             j_cl = 3
             strat.SelectedIndex = 3
-            GoTo LLASASA ' to check that strat is at the right one
+            GoTo set_checks ' to check that strat is at the right one
         End If
 
     End Sub
@@ -240,9 +240,9 @@ LLASASA:
         Dim a2 As String = "* Brandt T., Olsen P., Hartmann K.R. (2016) Fertilizers. Chapter 23"
         Dim a3a As String = "* Olsen P., Brandt T., Varga S., Hartmann K.R. (2016) Nitrogen fertilization I: The nitrogen balance.  Chapter 24"
         Dim a3b As String = "* Olsen P., Brandt T., Varga S., Hartmann K.R. (2016) Nitrogen fertilization II: Fertilizer requirements.  Chapter 25"
-        Dim a2015 As String
+        Dim version As String
 
-        a2015 = vs(7) & "  " ' this is the version
+        version = vs(7) & "  " ' this is the version
 
         Dim a5 As String
         a5 = " In : Hartmann & Novak, 2016. Principles of Agronomy for Sustainable Agriculture. Springer"
@@ -262,7 +262,7 @@ LLASASA:
 
 
         ' Message with the current version
-        MessageBox.Show(a1 & Environment.NewLine & a2 & Environment.NewLine & a3a & Environment.NewLine & a3b & Environment.NewLine & Environment.NewLine & a5 & Environment.NewLine & Environment.NewLine & Environment.NewLine & a10 & Environment.NewLine & Environment.NewLine & a6 & Environment.NewLine & a7 & Environment.NewLine & a8 & Environment.NewLine & Environment.NewLine & a9, a2015)
+        MessageBox.Show(a1 & Environment.NewLine & a2 & Environment.NewLine & a3a & Environment.NewLine & a3b & Environment.NewLine & Environment.NewLine & a5 & Environment.NewLine & Environment.NewLine & Environment.NewLine & a10 & Environment.NewLine & Environment.NewLine & a6 & Environment.NewLine & a7 & Environment.NewLine & a8 & Environment.NewLine & Environment.NewLine & a9, version)
 
     End Sub
 
@@ -360,7 +360,7 @@ LLASASA:
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        Dim dang3 As String
+        Dim report_text As String
         Dim header_line As String
         Dim P_soil_0 As String
         Dim K_soil_0 As String
@@ -376,12 +376,12 @@ LLASASA:
         Using outputFile As New StreamWriter(FileSystem.CurDir() & "\results.txt")
 
 
-            dang3 = Date.Now.ToLongDateString
+            report_text = Date.Now.ToLongDateString
             header_line = "FertiliCalc"
             outputFile.WriteLine(header_line) ' Line to be written
             outputFile.WriteLine("")
 
-            header_line = vs(8) & "  " & dang3
+            header_line = vs(8) & "  " & report_text
             outputFile.WriteLine(header_line) ' Line to be written
             outputFile.WriteLine("")
             outputFile.WriteLine("")
@@ -503,12 +503,12 @@ LLASASA:
 
             If CheckBox1.Checked = True Then
                 tillage = 1
-                dang3 = vs(24)
+                report_text = vs(24)
             Else
-                dang3 = vs(25)
+                report_text = vs(25)
             End If
             outputFile.WriteLine("")
-            outputFile.WriteLine(dang3)
+            outputFile.WriteLine(report_text)
             outputFile.WriteLine("")
         End Using
 
