@@ -22,7 +22,7 @@ Partial Public Class all_forms
         Dim ind(8) As Integer
         Dim ind_overall As Integer
         Dim soil_disturbance, soil_organic, clima_type, drainclass As Integer
-        Dim phh, cultivated, surface, cec_p, clima_type1 As Integer
+        Dim phh, cultivated, surface, cec_p As Integer
 
         Dim price_nut, ar1, nn1, pp1, kk1, pch As Single
         Dim frac_muc_m(8, 4) As Single
@@ -1042,20 +1042,19 @@ bb:
                                         cec_p = 3
                                     End If
                                 End If
-                                clima_type1 = clima_type
 
 
                                 If cec_p <> 3 Then
-                                    fracvol = f_volat(phh, cultivated, surface, cec_p, clima_type1)
+                                    fracvol = f_volat(phh, cultivated, surface, cec_p, clima_type)
                                 Else
                                     ' Linear interpolation from the class-2 value at CEC 100 to
                                     ' the class-1 value at 250, a span of 150. For example, CEC
                                     ' 175 gives the class-2 value plus half the difference.
                                     fracvol =
-                                f_volat(phh, cultivated, surface, 2, clima_type1) + _
-                                        (CEC_nad.Value - 100) * (f_volat(phh, cultivated, surface, 1, clima_type1) -
+                                f_volat(phh, cultivated, surface, 2, clima_type) + _
+                                        (CEC_nad.Value - 100) * (f_volat(phh, cultivated, surface, 1, clima_type) -
                                                                       f_volat(phh, cultivated, surface, 2, _
-                                                                              clima_type1)) / 150
+                                                                              clima_type)) / 150
                                 End If
 
                             Else
