@@ -11,9 +11,6 @@ Partial Public Class all_forms
         End
     End Sub
 
-    ''' <summary>
-    ''' When the values are equal, either branch returns the same value.
-    ''' </summary>
     Public Function Min(ZZ1 As Single, ZZ2 As Single) As Single
         If ZZ1 < ZZ2 Then
             Min = ZZ1

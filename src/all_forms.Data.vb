@@ -35,10 +35,6 @@ Partial Public Class all_forms
     ' soil textures
 
     Public crops_per_type(90)As Integer, n_crop_rot(20)As Integer, type_name(90)As String, numf(10, 500)As Integer
-    ''' <summary>
-    ''' order holds 301 x 301 Integers (VB bounds are inclusive), about 90,601 values or roughly 362
-    ''' KB, allocated whenever a form instance is built.
-    ''' </summary>
     Public order(300, 300)As Integer
     Public lname(20)As String, latin_name(900)As String, N_fix_code(200)As Integer, N_min(200)As Single, N_max(200)As Single,
        dm_h(200)As Single, dm_r(200)As Single, cv(200)As Integer, hi_est(200)As Single, fres_est(200)As Single, burning(20)As Integer

@@ -143,9 +143,6 @@ Partial Public Class all_forms
         Next
     End Sub
 
-    ''' <summary>
-    ''' End stops the process at once, without raising form closing events.
-    ''' </summary>
     Private Sub Button1b_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1b.Click
         End
     End Sub

@@ -5,11 +5,6 @@ Partial Public Class all_forms
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' Each WithEvents field lets its events be handled with Handles clauses. Assigning a different
-    ''' control to the field moves those handlers to the new control, and setting it to Nothing
-    ''' detaches them.
-    ''' </summary>
     Friend WithEvents TabControl1 As TabControl
     Friend WithEvents TabPage1 As TabPage
     Friend WithEvents TabPage2 As TabPage
@@ -96,10 +91,6 @@ Partial Public Class all_forms
     Friend WithEvents ToolStripMenuItem13 As ToolStripMenuItem
     Friend WithEvents Label5 As Label
     Friend WithEvents nno3_nad As NumericUpDown
-    ''' <summary>
-    ''' Renaming any of these column fields breaks every Handles clause and designer reference that
-    ''' uses the old name.
-    ''' </summary>
     Friend WithEvents P_bal As DataGridViewTextBoxColumn
     Friend WithEvents K_bal As DataGridViewTextBoxColumn
     Friend WithEvents Ca_bal As DataGridViewTextBoxColumn
@@ -150,21 +141,9 @@ Partial Public Class all_forms
     Public n_types As String
     Public n_rotation As Integer
     Public tillage As Integer
-    ''' <summary>
-    ''' Being a form-level field, i keeps its value between calls and is shared by every member of
-    ''' the form that uses it. A method that changes it also changes it for any caller using it at
-    ''' the time.
-    ''' </summary>
     Public i As Integer
     Public i_n_rotation As Integer
-    ''' <summary>
-    ''' The default is False until something sets it.
-    ''' </summary>
     Public soil_analysis As Boolean
-    ''' <summary>
-    ''' Single fields default to zero and keep about seven significant digits. Large sums can
-    ''' therefore lose their smaller terms.
-    ''' </summary>
     Public ib_y As Single
     Public ib_r As Single
     Public u1 As Single
