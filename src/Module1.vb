@@ -5,7 +5,6 @@ Imports System.Math
 Imports VB = Microsoft.VisualBasic
 
 Partial Public Class all_forms
-    Inherits Form
 
     Private Sub Button1b_Click(sender As Object, e As EventArgs)
         End

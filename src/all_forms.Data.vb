@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Partial Public Class all_forms
-    Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
     Public Sub New()
         MyBase.New()

@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Math
 
 Partial Public Class all_forms
-    Inherits System.Windows.Forms.Form
 
     Private Sub combobox_fertilizers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_fertilizers.SelectedIndexChanged
         Dim value As Integer

@@ -1,5 +1,4 @@
 Partial Public Class all_forms
-    Inherits System.Windows.Forms.Form
 
     Private Sub all_forms_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

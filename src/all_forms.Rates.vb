@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Math
 
 Partial Public Class all_forms
-    Inherits Form
 
     ''' <summary>
     ''' For each crop in the rotation, chooses the cheapest fertilizer mix for its N, P and K needs,
