@@ -89,7 +89,7 @@ Module fertilizer_1
     Public r_dm_medp As Single
     Public P_limit As Single
     Public fnl() As Single = {0, 0.1, 0.07, 0.03, 0, 0, 0}
-    Public Sub main()
+    Public Sub calc_requirements()
         Dim P_soil, K_soil, P_target, K_target, K_factor As Single
         Dim P_target_l() As Single = {0, 8, 10, 10, 10, 10, 12}
         Dim P_target_m() As Single = {0, 10, 12, 12, 12, 12, 20}

@@ -511,7 +511,7 @@ set_checks:
         ' The result grids are emptied before the calculation runs, so rows from a previous
         ' run do not remain.
         Call clear_tables()
-        Call fertilizer_1.main()
-        Call mainx()
+        Call fertilizer_1.calc_requirements()
+        Call show_requirements()
     End Sub
 End Class

@@ -16,7 +16,7 @@ Partial Public Class all_forms
         Next
 
         ' Val returns 0 for text that does not start with a number. A zero in u1 or u2 makes the
-        ' divisions in mainx return Infinity or NaN instead of raising an error.
+        ' divisions in show_requirements return Infinity or NaN instead of raising an error.
         u1 = Val(vs(104))
         u2 = Val(vs(105))
         u3 = Val(vs(106))
@@ -430,7 +430,7 @@ Partial Public Class all_forms
     ''' amounts to the running totals. Neither the rows nor the totals are cleared here, so a second
     ''' call adds to what is already there.
     ''' </summary>
-    Public Sub mainx()
+    Public Sub show_requirements()
 
         Dim k, i As Integer
 

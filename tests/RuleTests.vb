@@ -1,7 +1,7 @@
 Imports fertilizer_calc
 
 ''' <summary>
-''' The rules the requirement calculation (fertilizer_1.main) and the fertilizer rates
+''' The rules the requirement calculation (fertilizer_1.calc_requirements) and the fertilizer rates
 ''' (Button3b_Click) rest on, seen through the program's grids.
 ''' </summary>
 <Collection("program")>
