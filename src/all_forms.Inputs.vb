@@ -361,7 +361,7 @@ set_checks:
         Dim P_soil_0 As String
         Dim K_soil_0 As String
         Dim OrgMat_0 As String
-        Dim vs_cmc(4) As String
+        Dim strategy_names(4) As String
 
         ' The row count comes from ListBox2, which assumes each item there has a matching
         ' Crop_info row in the same order.
@@ -486,15 +486,15 @@ set_checks:
 
             ' Now the strategy
             strategy = strat.SelectedIndex + 1
-            vs_cmc(1) = vs(18)
-            vs_cmc(2) = vs(19)
-            vs_cmc(3) = vs(20)
-            vs_cmc(4) = vs(21)
+            strategy_names(1) = vs(18)
+            strategy_names(2) = vs(19)
+            strategy_names(3) = vs(20)
+            strategy_names(4) = vs(21)
             outputFile.WriteLine("*** " & vs(22))
             outputFile.WriteLine("")
             outputFile.WriteLine("")
-            ' strategy runs 1 to 4, matching the vs_cmc slots filled above.
-            outputFile.WriteLine(vs(23) & "  " & vs_cmc(strategy))
+            ' strategy runs 1 to 4, matching the strategy_names slots filled above.
+            outputFile.WriteLine(vs(23) & "  " & strategy_names(strategy))
             tillage = 0
 
             If CheckBox1.Checked = True Then
